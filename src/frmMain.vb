@@ -725,7 +725,7 @@ Public Class frmMain
 
             ra = Int(SecureRnd() * 100 + 1)
 
-            ' ra 1 to 49 picks lowercase and 51 to 100 uppercase.
+            ' ra 1 to 49 picks lowercase and 50 to 100 uppercase.
             If ra < 50 Then
 
                 ' rndNum runs 1 to 26, since SecureRnd stays below 1: 0.99999994 * 26 + 1
@@ -838,7 +838,7 @@ Public Class frmMain
 
                 End If
 
-            ElseIf ra > 50 Then
+            ElseIf ra >= 50 Then
 
                 rndNum = Int(SecureRnd() * 26 + 1)
 
