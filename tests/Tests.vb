@@ -11,6 +11,8 @@ Imports System.Text.RegularExpressions
 ''' </summary>
 Module Tests
 
+    Const Letters As String = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
+    Const Digits As String = "123456789"
     Const Symbols As String = "`~!@#$%^&*()-_=+[{]}\|;:',<.>/?"
 
     Dim passed As Integer
@@ -102,12 +104,13 @@ Module Tests
         For Each dialog As Form In Application.OpenForms
             If TypeOf dialog Is frmMain OrElse Not dialog.Visible Then Continue For
 
+            Dim answer As String() = Pending.Peek()
             Dim controls As List(Of Control) = AllControls(dialog)
-            Dim button As Button = controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = Pending.Peek()(0))
+            Dim button As Button = controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = answer(0))
             If button Is Nothing Then Continue For
 
-            If Pending.Peek()(1) IsNot Nothing Then
-                controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Pending.Peek()(1)
+            If answer(1) IsNot Nothing Then
+                controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer(1)
             End If
 
             For Each field As FieldInfo In dialog.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -141,9 +144,6 @@ Module Tests
         Return text.Count(Function(c) allowed.Contains(c))
 
     End Function
-
-    Const Letters As String = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
-    Const Digits As String = "123456789"
 
     Sub CreateOutput(f As frmMain)
 
