@@ -717,7 +717,8 @@ Public Class frmMain
     Private Sub createChar(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' The result goes back through the rndChar field, not a return value, so callers append
-        ' rndChar right after the call. With anycase False only lowercase letters are produced.
+        ' rndChar right after the call. With anycase False letters are lowercase, or uppercase
+        ' while chkUp is checked.
         ' sender and e are not used.
         If anycase = True Then
 
@@ -1060,6 +1061,12 @@ Public Class frmMain
 
             End If
 
+            If chkUp.Checked = True Then
+
+                rndChar = UCase(rndChar)
+
+            End If
+
         End If
 
     End Sub
@@ -1356,18 +1363,20 @@ Public Class frmMain
 
     Private Sub btnAd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAd.Click
 
-        ' Controls at y 128 and below (the chance bars) and at x 248 and beyond (Stylize) are cut
-        ' off at 240 by 128; 472 by 264 shows them. grpSettings was added to the form first, so it
-        ' is frontmost and covers the Presets, Options and Output boxes while enlarged.
-        If grpSettings.Width <> 472 Then
+        ' Stopping 8 short of Stylize (GroupBox6) and at the top of "Chance for:" (Label3) cuts off
+        ' Stylize and the chance bars; reaching 8 past Stylize's right and bottom edges shows them.
+        ' The sizes come from the controls, so they follow the form's scaling. grpSettings was
+        ' added to the form first, so it is frontmost and covers the Presets, Options and Output
+        ' boxes while enlarged.
+        If grpSettings.Width <> GroupBox6.Right + 8 Then
 
-            grpSettings.Width = 472
-            grpSettings.Height = 264
+            grpSettings.Width = GroupBox6.Right + 8
+            grpSettings.Height = GroupBox6.Bottom + 8
 
-        ElseIf grpSettings.Width = 472 Then
+        ElseIf grpSettings.Width = GroupBox6.Right + 8 Then
 
-            grpSettings.Width = 240
-            grpSettings.Height = 128
+            grpSettings.Width = GroupBox6.Left - 8
+            grpSettings.Height = Label3.Top
 
         End If
 
@@ -1515,7 +1524,7 @@ Public Class frmMain
 
     Private Sub chkAny_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAny.CheckedChanged
 
-        ' With anycase False, createChar returns only lowercase letters.
+        ' With anycase False, createChar returns lowercase letters, or uppercase under chkUp.
         If chkAny.Checked = True Then
 
             txtOutput.CharacterCasing = CharacterCasing.Normal

@@ -191,9 +191,14 @@ Module Tests
     Sub AdvancedSettings(f As frmMain)
 
         f.btnAd.PerformClick()
-        Check(f.grpSettings.Size = New Size(472, 264), "not enlarged: " & f.grpSettings.Size.ToString())
+        Dim area As Rectangle = f.grpSettings.ClientRectangle
+        Check(area.Contains(f.GroupBox6.Bounds) AndAlso area.Contains(f.scBar.Bounds), "Stylize or the symbol bar cut off at " & f.grpSettings.Size.ToString())
         f.btnAd.PerformClick()
-        Check(f.grpSettings.Size = New Size(240, 128), "not shrunk: " & f.grpSettings.Size.ToString())
+        area = f.grpSettings.ClientRectangle
+        Check(area.Contains(f.btnAd.Bounds) AndAlso area.Contains(f.txtCharNum.Bounds), "Advanced Settings or the count box cut off at " & f.grpSettings.Size.ToString())
+        For Each hidden As Control In {f.GroupBox6, f.lcBar, f.ncBar, f.scBar}
+            Check(Not area.IntersectsWith(hidden.Bounds), hidden.Name & " still shown at " & f.grpSettings.Size.ToString())
+        Next
 
     End Sub
 
@@ -223,6 +228,9 @@ Module Tests
 
         f.chkUp.Checked = True
         Check(f.txtOutput.CharacterCasing = CharacterCasing.Upper, "Uppercase not set")
+        f.chkStatic.Checked = True
+        Create(f, "300")
+        Check(f.txtOutput.TextLength = 300 AndAlso Count(f.txtOutput.Text, Letters.ToLower()) = 0, "small letters with Uppercase: " & f.txtOutput.Text)
         f.chkAny.Checked = True
         Check(f.txtOutput.CharacterCasing = CharacterCasing.Normal, "Anycase not set")
 
