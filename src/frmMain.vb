@@ -111,7 +111,7 @@ Public Class frmMain
 
             ' With only one category left, its bar is pushed to the top and all bars are locked.
             ' Assigning Value from code does not raise Scroll, so lh, nh and sh are not changed
-            ' here.
+            ' here, and the Else branch below moves the bars back to them.
             lcBar.Value = lcBar.Maximum
             lcBar.Enabled = False
             ncBar.Value = ncBar.Minimum
@@ -142,6 +142,9 @@ Public Class frmMain
             lcBar.Enabled = True
             ncBar.Enabled = True
             scBar.Enabled = True
+            lcBar.Value = lh
+            ncBar.Value = nh
+            scBar.Value = sh
 
         End If
 
@@ -204,6 +207,9 @@ Public Class frmMain
             lcBar.Enabled = True
             ncBar.Enabled = True
             scBar.Enabled = True
+            lcBar.Value = lh
+            ncBar.Value = nh
+            scBar.Value = sh
 
         End If
 
@@ -266,6 +272,9 @@ Public Class frmMain
             lcBar.Enabled = True
             ncBar.Enabled = True
             scBar.Enabled = True
+            lcBar.Value = lh
+            ncBar.Value = nh
+            scBar.Value = sh
 
         End If
 
@@ -307,10 +316,11 @@ Public Class frmMain
         ' Generates output using characters and values set in other procedures of the program.
 
         Try
-            ' Only the first character of the text is tested here. CharNum is a String, so the
-            ' loop condition converts it to a number on every pass. Text that does not convert
-            ' raises there, and the Catch shows the message.
-            If Char.IsNumber(txtCharNum.Text) = True Then
+            ' Only the first character of the text is tested here, and counts of 9000000 or more
+            ' are turned away below. CharNum is a String, so the loop condition converts it to a
+            ' number on every pass. Text that does not convert raises there, and the Catch shows
+            ' the message.
+            If Char.IsNumber(txtCharNum.Text) = True And Val(txtCharNum.Text) < 9000000 Then
                 If Continuous = False Then
                     Dim strCountInt As Int32
                     Dim ra As Int32
@@ -470,7 +480,7 @@ Public Class frmMain
                     End While
                 End If
 
-            ElseIf txtCharNum.Text = "9000000" Then
+            ElseIf Val(txtCharNum.Text) >= 9000000 Then
                 MessageBox.Show("That number is too big.")
 
             Else
@@ -521,8 +531,8 @@ Public Class frmMain
             ' created.
             Dim tf As New StreamWriter("output" + fileCount.ToString() + ".txt", True)
 
-            ' Colors are written as signed ARGB integers; opaque white gives -1.
-            tf.Write("<html><body bgcolor=" + txtSample.BackColor.ToArgb().ToString() + "><font color=" + txtSample.ForeColor.ToArgb().ToString() + " face=" + txtSample.Font.FontFamily.Name + ">" + "<p>")
+            ' Colors are written as #RRGGBB and the output text is HTML-encoded.
+            tf.Write("<html><body bgcolor=""#" + (txtSample.BackColor.ToArgb() And &HFFFFFF).ToString("X6") + """><font color=""#" + (txtSample.ForeColor.ToArgb() And &HFFFFFF).ToString("X6") + """ face=""" + txtSample.Font.FontFamily.Name + """>" + "<p>")
 
             If txtSample.Font.Bold = True Then
 
@@ -549,7 +559,7 @@ Public Class frmMain
             End If
 
             'Write the contents of the Output box to this file.
-            tf.Write(txtOutput.Text + "</body></html>")
+            tf.Write(System.Net.WebUtility.HtmlEncode(txtOutput.Text) + "</body></html>")
 
             tf.Close()
 
@@ -574,7 +584,7 @@ Public Class frmMain
 
             ' WriteLine puts each tag on its own line; the .txt branch above writes them run
             ' together.
-            tf.WriteLine("<html><body bgcolor=" + txtSample.BackColor.ToArgb().ToString() + "><font color=" + txtSample.ForeColor.ToArgb().ToString() + " face=" + txtSample.Font.FontFamily.Name + ">" + "<p>")
+            tf.WriteLine("<html><body bgcolor=""#" + (txtSample.BackColor.ToArgb() And &HFFFFFF).ToString("X6") + """><font color=""#" + (txtSample.ForeColor.ToArgb() And &HFFFFFF).ToString("X6") + """ face=""" + txtSample.Font.FontFamily.Name + """>" + "<p>")
 
             If txtSample.Font.Bold = True Then
 
@@ -601,7 +611,7 @@ Public Class frmMain
             End If
 
             'Write the contents of the Output box to this file.
-            tf.WriteLine(txtOutput.Text + "</body></html>")
+            tf.WriteLine(System.Net.WebUtility.HtmlEncode(txtOutput.Text) + "</body></html>")
 
             tf.Close()
 

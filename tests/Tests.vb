@@ -309,24 +309,26 @@ Module Tests
     Sub SaveOutput(f As frmMain)
 
         File.WriteAllText("output2.txt", "old")
-        f.txtOutput.Text = "hello"
+        f.txtOutput.Text = "a<b&c"
         Answer("OK")
         f.btnSave.PerformClick()
-        Check(File.ReadAllText("output1.txt") = "hello", "plain save wrote " & File.ReadAllText("output1.txt"))
+        Check(File.ReadAllText("output1.txt") = "a<b&c", "plain save wrote " & File.ReadAllText("output1.txt"))
         Check(Messages.Contains("Output has been saved in a text file."), "no saved message")
 
         f.txtSample.Font = New Font(FontFamily.GenericSerif, 10, System.Drawing.FontStyle.Bold)
+        f.txtSample.BackColor = Color.Navy
+        f.txtSample.ForeColor = Color.Red
         f.chkTags.Checked = True
         Answer("OK")
         f.btnSave.PerformClick()
         Check(File.ReadAllText("output2.txt") = "old", "existing output2.txt overwritten")
-        Dim head As String = "<html><body bgcolor=" & f.txtSample.BackColor.ToArgb() & "><font color=" & f.txtSample.ForeColor.ToArgb() & " face=" & f.txtSample.Font.FontFamily.Name & "><p>"
-        Check(File.ReadAllText("output3.txt") = head & "<strong>hello</body></html>", "tags save wrote " & File.ReadAllText("output3.txt"))
+        Dim head As String = "<html><body bgcolor=""#000080""><font color=""#FF0000"" face=""" & f.txtSample.Font.FontFamily.Name & """><p>"
+        Check(File.ReadAllText("output3.txt") = head & "<strong>a&lt;b&amp;c</body></html>", "tags save wrote " & File.ReadAllText("output3.txt"))
 
         f.chkHTML.Checked = True
         Answer("OK")
         f.btnSave.PerformClick()
-        Check(File.ReadAllText("output1.html") = String.Join(Environment.NewLine, head, "<strong>", "hello</body></html>", ""), "HTML save wrote " & File.ReadAllText("output1.html"))
+        Check(File.ReadAllText("output1.html") = String.Join(Environment.NewLine, head, "<strong>", "a&lt;b&amp;c</body></html>", ""), "HTML save wrote " & File.ReadAllText("output1.html"))
 
     End Sub
 
