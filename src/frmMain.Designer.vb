@@ -50,7 +50,7 @@ Partial Public Class frmMain
     Friend WithEvents scBar As System.Windows.Forms.TrackBar
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Cd As System.Windows.Forms.ColorDialog
-    Friend WithEvents FontStyle As System.Windows.Forms.FontDialog
+    Friend WithEvents Fd As System.Windows.Forms.FontDialog
     Friend WithEvents ofd2 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Alignment As System.Windows.Forms.ComboBox
@@ -125,7 +125,7 @@ Partial Public Class frmMain
         Me.btnClear = New System.Windows.Forms.Button
         Me.ofd = New System.Windows.Forms.OpenFileDialog
         Me.ofd2 = New System.Windows.Forms.OpenFileDialog
-        Me.FontStyle = New System.Windows.Forms.FontDialog
+        Me.Fd = New System.Windows.Forms.FontDialog
         Me.Cd = New System.Windows.Forms.ColorDialog
         Me.grpSettings.SuspendLayout()
         Me.GroupBox6.SuspendLayout()
@@ -671,11 +671,11 @@ Partial Public Class frmMain
         Me.ofd2.Filter = "Text Files|*.txt"
         Me.ofd2.Title = "Export Output"
         '
-        'FontStyle
+        'Fd
         '
-        Me.FontStyle.AllowScriptChange = False
-        Me.FontStyle.FontMustExist = True
-        Me.FontStyle.ShowColor = True
+        Me.Fd.AllowScriptChange = False
+        Me.Fd.FontMustExist = True
+        Me.Fd.ShowColor = True
         '
         'Cd
         '

@@ -1397,16 +1397,15 @@ Public Class frmMain
 
         Dim FR As DialogResult
 
-        ' FontStyle here is the FontDialog field. Its ShowColor setting lets the same dialog set
-        ' the sample's text color.
-        FR = FontStyle.ShowDialog()
+        ' The font dialog's ShowColor setting lets the same dialog set the sample's text color.
+        FR = Fd.ShowDialog()
 
         If FR <> DialogResult.Cancel Then
 
             With txtSample
 
-                .Font = FontStyle.Font
-                .ForeColor = FontStyle.Color
+                .Font = Fd.Font
+                .ForeColor = Fd.Color
 
             End With
 

@@ -268,8 +268,8 @@ Module Tests
 
     Sub Stylize(f As frmMain)
 
-        f.FontStyle.Font = New Font(FontFamily.GenericSerif, 14, System.Drawing.FontStyle.Bold)
-        f.FontStyle.Color = Color.Red
+        f.Fd.Font = New Font(FontFamily.GenericSerif, 14, System.Drawing.FontStyle.Bold)
+        f.Fd.Color = Color.Red
         Answer("OK")
         f.btnFont.PerformClick()
         Check(f.txtSample.Font.Bold AndAlso f.txtSample.Font.Size = 14, "font not set: " & f.txtSample.Font.ToString())
