@@ -702,13 +702,13 @@ Public Class frmMain
 
             ElseIf File.Exists(ofd2.FileName) = True Then
 
-                Dim sr As New StreamWriter(ofd2.FileName, True)
+                Dim sw As New StreamWriter(ofd2.FileName, True)
 
                 ' Two line breaks separate the appended output from the file's existing text. The
                 ' chosen file must already exist; it is not created here.
-                sr.Write(ControlChars.CrLf + ControlChars.CrLf + txtOutput.Text)
+                sw.Write(ControlChars.CrLf + ControlChars.CrLf + txtOutput.Text)
 
-                sr.Close()
+                sw.Close()
 
                 MessageBox.Show("Output has been appended to selected file.")
 
